@@ -18,7 +18,7 @@ Public Class Form27
     ''' </summary>
     Private Sub PictureBox3_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PictureBox3.Click
         Form32.load_values()
-        scroll = False
+        Module1.scroll = False
         screen_time = 0
         Form1.Show()
         Me.Hide()
