@@ -32,7 +32,7 @@ Public Class ReadingsTests
                    pz2_calc_val = 12.5D
                    alarm_present = True
                    Ui.Pump(2300)
-                   Assert.Equal("12.5", readings.Label1.Text)
+                   Assert.Equal(CStr(12.5D), readings.Label1.Text)
                    Assert.True(readings.PictureBox7.Visible)
                    alarm_present = False
                    Ui.Pump(2100)
