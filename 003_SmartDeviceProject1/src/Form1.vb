@@ -20,8 +20,9 @@ Public Class Form1
         Me.Left = start_position_x
         Me.Top = start_position_y
 
-        If File.Exists(password_file()) Then
-            Dim saved As String() = File.ReadAllLines(password_file())
+        Dim passwords As String = password_file()
+        If File.Exists(passwords) Then
+            Dim saved As String() = File.ReadAllLines(passwords)
             password_1 = saved(0)
             password_2 = saved(1)
             password_3 = saved(2)
