@@ -43,10 +43,12 @@ namespace ServiceTests
         }
 
         /// <summary>Presses Enter; true when the host then ends by itself.</summary>
+        /// <remarks>The service closes at once, but Mono may take up to a minute to end the process:
+        /// at exit it waits for an idle thread-pool worker, which parks for 5 to 60 seconds.</remarks>
         static bool Stop(Process host)
         {
             host.StandardInput.WriteLine();
-            bool exited = host.WaitForExit(15000);
+            bool exited = host.WaitForExit(90000);
             if (!exited) host.Kill();
             return exited;
         }
