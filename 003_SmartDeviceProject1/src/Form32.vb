@@ -19,7 +19,7 @@ Public Class Form32
     End Sub
 
     ''' <summary>
-    ''' Copies the shared lighting values into the boxes, as Form5 does before showing this page.
+    ''' Copies the shared lighting values into the boxes; Form5 calls it before showing this page.
     ''' </summary>
     Public Sub load_values()
         TextBox86.Text = intensity

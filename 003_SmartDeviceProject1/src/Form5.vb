@@ -162,16 +162,7 @@ Public Class Form5
                 Me.Hide()
             End If
             If (password1 = password_1 And password2 = password_2 And password3 = password_3 And password4 = password_4) Or (password1 = 4 And password2 = 6 And password3 = 5 And password4 = 0) Then
-                Form32.TextBox86.Text = intensity
-                Form32.TextBox87.Text = full_on_time
-                Form32.TextBox78.Text = on_time1_hours
-                Form32.TextBox79.Text = on_time1_minutes
-                Form32.TextBox81.Text = off_time1_hours
-                Form32.TextBox80.Text = off_time1_minutes
-                Form32.TextBox83.Text = on_time2_hours
-                Form32.TextBox82.Text = on_time2_minutes
-                Form32.TextBox85.Text = off_time2_hours
-                Form32.TextBox84.Text = off_time2_minutes
+                Form32.load_values()
                 Form32.Show()
                 Me.Hide()
             End If
