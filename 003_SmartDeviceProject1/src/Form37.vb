@@ -61,7 +61,7 @@ Public Class Form37
     End Sub
 
     Private Sub PictureBox8_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox8.Click
-        If password1 = password_1 And password2 = password_2 And password3 = password_3 And password4 = password_4 Or password1 = 4 And password2 = 6 And password3 = 5 And password4 = 0 Then
+        If password1 = password_1 And password2 = password_2 And password3 = password_3 And password4 = password_4 Then
             Form1.CloseMySerialPort()
             Form1.Dispose()
             Form2.Dispose()

@@ -413,21 +413,14 @@ Public Class Form38
                 password3 = 0
                 password4 = 0
                 Exit Sub
-            ElseIf password1 = 4 And password2 = 6 And password3 = 5 And password4 = 0 Then
-                Label5.Text = "ENTER NEW PASSWORD"
-                password2_valid = False
-                password1_valid = True
-                Label1.Text = " "
-                Label2.Text = " "
-                Label3.Text = " "
-                Label4.Text = " "
+            Else
+                waiting_valid = True
                 password_count = 0
                 password1 = 0
                 password2 = 0
                 password3 = 0
                 password4 = 0
-                Exit Sub
-            Else
+                show_password()
                 Exit Sub
             End If
         End If

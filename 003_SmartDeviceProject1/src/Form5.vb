@@ -161,7 +161,7 @@ Public Class Form5
                 Form36.Show()
                 Me.Hide()
             End If
-            If (password1 = password_1 And password2 = password_2 And password3 = password_3 And password4 = password_4) Or (password1 = 4 And password2 = 6 And password3 = 5 And password4 = 0) Then
+            If (password1 = password_1 And password2 = password_2 And password3 = password_3 And password4 = password_4) Then
                 Form32.load_values()
                 Form32.Show()
                 Me.Hide()

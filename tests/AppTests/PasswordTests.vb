@@ -50,18 +50,18 @@ Public Class PasswordTests
                    Assert.Equal("06:00", Forms.Form36.Label10.Text)
                    Assert.Equal("18:30", Forms.Form36.Label13.Text)
 
-                   For Each code As String In {"5678", "4650"}
-                       Forms.Form32.Hide()
-                       settings.Show()
+                   settings.Show()
+                   For Each code As String In {"4650", "5678"}
+                       Assert.False(Forms.Form32.Visible)
                        For i As Integer = 1 To 4
                            Ui.Tap(settings, "PictureBox5")
                        Next
                        Ui.Enter(settings, code)
-                       Assert.True(Forms.Form32.Visible)
-                       Assert.Equal("42", Forms.Form32.TextBox86.Text)
-                       Assert.Equal("6", Forms.Form32.TextBox78.Text)
-                       Assert.Equal("30", Forms.Form32.TextBox84.Text)
                    Next
+                   Assert.True(Forms.Form32.Visible)
+                   Assert.Equal("42", Forms.Form32.TextBox86.Text)
+                   Assert.Equal("6", Forms.Form32.TextBox78.Text)
+                   Assert.Equal("30", Forms.Form32.TextBox84.Text)
                End Sub)
     End Sub
 
@@ -74,6 +74,11 @@ Public Class PasswordTests
                        Forms.Form5.Show()
                        Ui.Tap(Forms.Form5, "PictureBox18")
                        Assert.True(change.Visible)
+                       Ui.Enter(change, "4650")
+                       Assert.Equal("ENTER CURRENT PASSWORD", change.Label5.Text)
+                       Ui.Tap(change, "PictureBox2")
+                       Forms.Form5.Show()
+                       Ui.Tap(Forms.Form5, "PictureBox18")
                        Ui.Enter(change, "5678")
                        Assert.Equal("ENTER NEW PASSWORD", change.Label5.Text)
                        Ui.Enter(change, "2468")

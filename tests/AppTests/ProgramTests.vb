@@ -9,6 +9,10 @@ Public Class ProgramTests
     Public Sub ProgramOpensOnForm1AndTheEngineerCodeOnForm37EndsIt()
         Dim home As Form = Nothing
         Dim opened As Boolean = False
+        password_1 = 2
+        password_2 = 5
+        password_3 = 8
+        password_4 = 0
         Ui.Run(Sub()
                    Dim started As New Timer With {.Interval = 300}
                    AddHandler started.Tick, Sub()
@@ -16,7 +20,7 @@ Public Class ProgramTests
                                                 home = Forms.Form1
                                                 opened = My.MyProject.Application.ApplicationContext.MainForm Is home AndAlso home.Visible
                                                 home.Close()
-                                                Ui.Enter(Forms.Form37, "4650")
+                                                Ui.Enter(Forms.Form37, "2580")
                                             End Sub
                    started.Start()
                    My.MyApplication.Main(New String() {})
@@ -36,7 +40,7 @@ Public Class ProgramTests
                    Forms.Form9.Close()
                    Dim leaving As Form37 = Forms.Form37
                    Assert.True(leaving.Visible)
-                   Ui.Enter(leaving, "1234")
+                   Ui.Enter(leaving, "4650")
                    Assert.False(leaving.Visible)
                    Assert.True(Forms.Form1.Visible)
                    Assert.Equal(0, password_count)
