@@ -113,9 +113,6 @@ Public Class Form36
                 Me.Hide()
             End If
         End If
-
-        Form4.Show()
-        Me.Hide()
     End Sub
 
     Private Sub PictureBox18_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox18.Click

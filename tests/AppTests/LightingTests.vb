@@ -58,8 +58,10 @@ Public Class LightingTests
     End Sub
 
     <Fact>
-    Public Sub Form36HomeLoadsTheEngineersPageAndShowsForm1()
+    Public Sub Form36HomeLoadsTheEngineersPageAndNextShowsOnePage()
         intensity = 37
+        number_of_zones = 0
+        bioscreen_enabled = False
         Ui.Run(Sub()
                    Dim lighting As Form36 = Forms.Form36
                    lighting.Show()
@@ -67,6 +69,11 @@ Public Class LightingTests
                    Assert.Equal("37", Forms.Form32.TextBox86.Text)
                    Assert.True(Forms.Form1.Visible)
                    Assert.False(lighting.Visible)
+
+                   lighting.Show()
+                   Ui.Tap(lighting, "PictureBox5")
+                   Assert.True(Forms.Form27.Visible)
+                   Assert.False(Forms.Form4.Visible)
                End Sub)
     End Sub
 End Class
