@@ -54,11 +54,11 @@ Public Class Form2
 
         DbName = txtDbName.Text.ToString()
         DbHost = txtIpaddr.Text.ToString()
-        ' Throws on an empty or non-numeric port. The client is rebuilt from the text boxes on
-        ' every activation.
-        DbPort = Int32.Parse(txtPort.Text.ToString())
-
-        dbClient = New BTClientLib.BtrieveDbClient(DbHost, DbPort, DbName)
+        ' The client is rebuilt from the text boxes on every activation; with an empty or
+        ' non-numeric port the last one is kept.
+        If Int32.TryParse(txtPort.Text.ToString(), DbPort) Then
+            dbClient = New BTClientLib.BtrieveDbClient(DbHost, DbPort, DbName)
+        End If
 
     End Sub
 
@@ -67,7 +67,7 @@ Public Class Form2
         ' Dialogs show character codes 13, 112 and 113.
         Dim pressKey As String = e.KeyCode.ToString()
         
-        If pressKey = "ENT" Then
+        If e.KeyCode = Keys.Enter Then
             MessageBox.Show(Asc(vbCr).ToString(), "KeyDown ENT", MessageBoxButtons.OK, MessageBoxIcon.None, MessageBoxDefaultButton.Button1)
         ElseIf pressKey = "F1" Then
             MessageBox.Show(Asc("p").ToString(), "KeyDown F1", MessageBoxButtons.OK, MessageBoxIcon.None, MessageBoxDefaultButton.Button1)

@@ -39,6 +39,11 @@ Public Class Form2Tests
                    Ui.Tap(screen, "btnQuery")
                    rows = Field(screen, "tmpStr")
                    Assert.Equal("test9", rows.Single()("comments"))
+
+                   screen.txtPort.Text = ""
+                   Ui.Raise(screen, "OnActivated", EventArgs.Empty)
+                   Ui.Tap(screen, "btnQuery")
+                   Assert.Equal("test9", CType(Field(screen, "tmpStr"), List(Of Dictionary(Of String, String))).Single()("comments"))
                End Sub)
     End Sub
 
