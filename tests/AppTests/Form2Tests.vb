@@ -43,7 +43,8 @@ Public Class Form2Tests
                    screen.txtPort.Text = ""
                    Ui.Raise(screen, "OnActivated", EventArgs.Empty)
                    Ui.Tap(screen, "btnQuery")
-                   Assert.Equal("test9", CType(Field(screen, "tmpStr"), List(Of Dictionary(Of String, String))).Single()("comments"))
+                   rows = Field(screen, "tmpStr")
+                   Assert.Equal("test9", rows.Single()("comments"))
                End Sub)
     End Sub
 
