@@ -30,21 +30,20 @@ namespace WCFTest
 
                 // Reuse a metadata behavior that is already configured rather than add a second
                 // one, since a description may hold only one behavior of each type.
-                ServiceMetadataBehavior behvior =//加入服务行为
+                ServiceMetadataBehavior behavior =//加入服务行为
                     host.Description.Behaviors.Find<ServiceMetadataBehavior>();
-                        bool isMissing =  behvior==null;
-                if (isMissing)  
+                if (behavior == null)
                 {
-                    behvior = new ServiceMetadataBehavior();
-                    behvior.HttpGetEnabled = true;
-                    behvior.HttpGetUrl = baseAddress;
-                    host.Description.Behaviors.Add(behvior);
+                    behavior = new ServiceMetadataBehavior();
+                    behavior.HttpGetEnabled = true;
+                    behavior.HttpGetUrl = baseAddress;
+                    host.Description.Behaviors.Add(behavior);
 
                 }
                 else
                 {
-                    behvior.HttpGetEnabled = true;
-                    behvior.HttpGetUrl = baseAddress;
+                    behavior.HttpGetEnabled = true;
+                    behavior.HttpGetUrl = baseAddress;
                 }
 
                 // Behaviors and endpoints must be set before Open.
