@@ -12,7 +12,7 @@ Public Class Form2
 
 
     Private dbClient As BTClientLib.BtrieveDbClient
-    Private tmpStr As List(Of Dictionary(Of String, String))
+    Private queryRows As List(Of Dictionary(Of String, String))
     Private affected_rows As Integer
 
     Private DbPort As Integer
@@ -35,9 +35,8 @@ Public Class Form2
 
     End Sub
     Private Sub btScanLib_OnScan(ByVal result As String)
-        Dim scan_result As String = result
         ' The scanned barcode replaces the IP address label's caption.
-        Label1.Text = scan_result
+        Label1.Text = result
 
     End Sub
     Private Sub Form2_Activated(sender As Object, e As EventArgs) Handles Me.Activated
@@ -52,11 +51,11 @@ Public Class Form2
             btScanLib.Enable()
         End If
 
-        DbName = txtDbName.Text.ToString()
-        DbHost = txtIpaddr.Text.ToString()
+        DbName = txtDbName.Text
+        DbHost = txtIpaddr.Text
         ' The client is rebuilt from the text boxes on every activation; with an empty or
         ' non-numeric port the last one is kept.
-        If Int32.TryParse(txtPort.Text.ToString(), DbPort) Then
+        If Int32.TryParse(txtPort.Text, DbPort) Then
             dbClient = New BTClientLib.BtrieveDbClient(DbHost, DbPort, DbName)
         End If
 
@@ -78,12 +77,12 @@ Public Class Form2
     End Sub
 
     Private Sub btnQuery_Click(sender As Object, e As EventArgs) Handles btnQuery.Click
-        tmpStr = dbClient.Query(txtSqlQuery.Text.ToString())
+        queryRows = dbClient.Query(txtSqlQuery.Text)
     End Sub
 
     Private Sub btnExecute_Click(sender As Object, e As EventArgs) Handles btnExecute.Click
 
-        affected_rows = dbClient.Execute(txtSqlExecute.Text.ToString())
+        affected_rows = dbClient.Execute(txtSqlExecute.Text)
 
 
     End Sub

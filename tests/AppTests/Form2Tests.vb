@@ -29,7 +29,7 @@ Public Class Form2Tests
         Ui.Run(Sub()
                    Dim screen As Form2 = ShowOnTestServer()
                    Ui.Tap(screen, "btnQuery")
-                   Dim rows As List(Of Dictionary(Of String, String)) = Field(screen, "tmpStr")
+                   Dim rows As List(Of Dictionary(Of String, String)) = Field(screen, "queryRows")
                    Assert.Equal(2, rows.Count)
                    Assert.Contains(rows, Function(row) row("student_id") = "100062607" AndAlso row("comments") = "none")
 
@@ -37,13 +37,13 @@ Public Class Form2Tests
                    Assert.Equal(1, Field(screen, "affected_rows"))
                    screen.txtSqlQuery.Text = "SELECT Comments FROM Billing WHERE Student_ID=100062607"
                    Ui.Tap(screen, "btnQuery")
-                   rows = Field(screen, "tmpStr")
+                   rows = Field(screen, "queryRows")
                    Assert.Equal("test9", rows.Single()("comments"))
 
                    screen.txtPort.Text = ""
                    Ui.Raise(screen, "OnActivated", EventArgs.Empty)
                    Ui.Tap(screen, "btnQuery")
-                   rows = Field(screen, "tmpStr")
+                   rows = Field(screen, "queryRows")
                    Assert.Equal("test9", rows.Single()("comments"))
                End Sub)
     End Sub
