@@ -18,7 +18,7 @@ Public Class LogWriter
 
     Private Sub New()
         ' log.txt is placed in the folder of the assembly's first module.
-        m_exePath = Path.GetDirectoryName(Me.GetType().Assembly.[GetModules]()(0).FullyQualifiedName)
+        m_exePath = Path.GetDirectoryName(Me.GetType().Assembly.GetModules()(0).FullyQualifiedName)
     End Sub
     Public Sub Log(logMessage As String)
         ' Opens, appends and closes the file on each call; any I/O error is swallowed, so logging
@@ -41,10 +41,10 @@ Public Class LogWriter
                 ' {"a","b"} yields ["a"\n,"b"\n], where \n is two literal characters; an empty
                 ' array gives [].
                 Dim arryStr As String = "["
-                Dim fc As Boolean = True
+                Dim first As Boolean = True
                 For Each a In arry
-                    arryStr += String.Format("{0}""{1}""\n", If(fc, "", ","), a)
-                    fc = False
+                    arryStr += String.Format("{0}""{1}""\n", If(first, "", ","), a)
+                    first = False
                 Next
                 arryStr += "]"
 
