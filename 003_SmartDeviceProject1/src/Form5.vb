@@ -109,55 +109,55 @@ Public Class Form5
             If password1 = password_5 And password2 = password_6 And password3 = password_7 And password4 = password_8 Then
                 Form36.Label8.Text = intensity
                 Form36.Label9.Text = full_on_time
-                Dim temp0 As String
+                Dim hours As String
                 If (on_time1_hours < 10) Then
-                    temp0 = "0" & on_time1_hours
+                    hours = "0" & on_time1_hours
                 Else
-                    temp0 = on_time1_hours
+                    hours = on_time1_hours
                 End If
-                Dim temp1 As String
+                Dim minutes As String
                 If (on_time1_minutes < 10) Then
-                    temp1 = "0" & on_time1_minutes
+                    minutes = "0" & on_time1_minutes
                 Else
-                    temp1 = on_time1_minutes
+                    minutes = on_time1_minutes
                 End If
-                Form36.Label10.Text = temp0 & ":" & temp1
+                Form36.Label10.Text = hours & ":" & minutes
 
                 If (off_time1_hours < 10) Then
-                    temp0 = "0" & off_time1_hours
+                    hours = "0" & off_time1_hours
                 Else
-                    temp0 = off_time1_hours
+                    hours = off_time1_hours
                 End If
                 If (off_time1_minutes < 10) Then
-                    temp1 = "0" & off_time1_minutes
+                    minutes = "0" & off_time1_minutes
                 Else
-                    temp1 = off_time1_minutes
+                    minutes = off_time1_minutes
                 End If
-                Form36.Label11.Text = temp0 & ":" & temp1
+                Form36.Label11.Text = hours & ":" & minutes
 
                 If (on_time2_hours < 10) Then
-                    temp0 = "0" & on_time2_hours
+                    hours = "0" & on_time2_hours
                 Else
-                    temp0 = on_time2_hours
+                    hours = on_time2_hours
                 End If
                 If (on_time2_minutes < 10) Then
-                    temp1 = "0" & on_time2_minutes
+                    minutes = "0" & on_time2_minutes
                 Else
-                    temp1 = on_time2_minutes
+                    minutes = on_time2_minutes
                 End If
-                Form36.Label12.Text = temp0 & ":" & temp1
+                Form36.Label12.Text = hours & ":" & minutes
 
                 If (off_time2_hours < 10) Then
-                    temp0 = "0" & off_time2_hours
+                    hours = "0" & off_time2_hours
                 Else
-                    temp0 = off_time2_hours
+                    hours = off_time2_hours
                 End If
                 If (off_time2_minutes < 10) Then
-                    temp1 = "0" & off_time2_minutes
+                    minutes = "0" & off_time2_minutes
                 Else
-                    temp1 = off_time2_minutes
+                    minutes = off_time2_minutes
                 End If
-                Form36.Label13.Text = temp0 & ":" & temp1
+                Form36.Label13.Text = hours & ":" & minutes
                 Form36.Show()
                 Me.Hide()
             End If
